@@ -14,7 +14,7 @@ Public Class RegoForm
     Public Sub setkey(ck As String)
         cdcode = ck
     End Sub
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+    Private Sub RegoForm_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         If fsubmitted = False Then
             Me.DialogResult = Windows.Forms.DialogResult.No
         End If
@@ -266,15 +266,15 @@ Public Class RegoForm
 
     End Sub
 
-    Private Sub FirstName_Box_TextChanged(sender As Object, e As EventArgs) Handles FirstName_Box.Leave
+    Private Sub FirstName_Box_Leave(sender As Object, e As EventArgs) Handles FirstName_Box.Leave
         validatebox("FN")
     End Sub
 
-    Private Sub LastName_Box_TextChanged(sender As Object, e As EventArgs) Handles LastName_Box.Leave
+    Private Sub LastName_Box_Leave(sender As Object, e As EventArgs) Handles LastName_Box.Leave
         validatebox("LN")
     End Sub
 
-    Private Sub Address_Box_TextChanged(sender As Object, e As EventArgs) Handles Address_Box.Leave
+    Private Sub Address_Box_Leave(sender As Object, e As EventArgs) Handles Address_Box.Leave
         validatebox("AD")
     End Sub
 
@@ -282,23 +282,23 @@ Public Class RegoForm
         validatebox("CY")
     End Sub
 
-    Private Sub State_Box_SelectedIndexChanged(sender As Object, e As EventArgs) Handles State_Box.Leave
+    Private Sub State_Box_Leave(sender As Object, e As EventArgs) Handles State_Box.Leave
         validatebox("ST")
     End Sub
 
-    Private Sub PostCode_Box_TextChanged(sender As Object, e As EventArgs) Handles PostCode_Box.Leave
+    Private Sub PostCode_Box_Leave(sender As Object, e As EventArgs) Handles PostCode_Box.Leave
         validatebox("PC")
     End Sub
 
-    Private Sub Email_Box_TextChanged(sender As Object, e As EventArgs) Handles Email_Box.Leave
+    Private Sub Email_Box_Leave(sender As Object, e As EventArgs) Handles Email_Box.Leave
         validatebox("EM")
     End Sub
 
-    Private Sub Phone_Box_TextChanged(sender As Object, e As EventArgs) Handles Phone_Box.Leave
+    Private Sub Phone_Box_Leave(sender As Object, e As EventArgs) Handles Phone_Box.Leave
         validatebox("PN")
     End Sub
 
-    Private Sub Mobile_Box_TextChanged(sender As Object, e As EventArgs) Handles Mobile_Box.Leave
+    Private Sub Mobile_Box_Leave(sender As Object, e As EventArgs) Handles Mobile_Box.Leave
         validatebox("MN")
     End Sub
 
