@@ -35,7 +35,7 @@ Public Class RegoForm
         ' Load Country Codes into the combo box
 
         Dim ctrcodes() As String
-        ctrcodes = My.Resources.countrycodes.Replace(Chr(10), "").Split(Chr(13))
+        ctrcodes = My.Resources.countrycodes.Replace(ControlChars.Lf, "").Split(ControlChars.Cr)
 
         For Each cccode As String In ctrcodes
             Me.Country_Box.Items.Add(Mid(cccode, 4))
@@ -177,7 +177,7 @@ Public Class RegoForm
 
         If btype = "EM" Or btype = "ALL" Then
             Dim strPattern As String = "\w+([-+.']\w+)*@\w+([-.]\w+)*\.\w+([-.]\w+)*"
-            If Regex.Match(Email_Box.Text.ToString, strPattern).Success = False Then
+            If Regex.Match(Email_Box.Text, strPattern).Success = False Then
                 Email_Box.BackColor = Color.OrangeRed
                 adderror("[EM]")
                 If Not jumpall Then
@@ -316,20 +316,20 @@ Public Class RegoForm
             Try
                 Using client As New WebClient()
 
-                    ' define the keys and values t to post
+                    ' define the keys and values to post
 
                     Dim pdata As New Specialized.NameValueCollection()
-                    pdata.Add("company", capfirst(Company_Box.Text.ToString))
-                    pdata.Add("fname", capfirst(FirstName_Box.Text.ToString))
-                    pdata.Add("sname", capfirst(LastName_Box.Text.ToString))
-                    pdata.Add("address", Address_Box.Text.ToString)
-                    pdata.Add("city", City_Box.Text.ToString)
-                    pdata.Add("gstate", State_Box.Text.ToString)
-                    pdata.Add("pcode", PostCode_Box.Text.ToString)
-                    pdata.Add("country", Country_Box.Text.ToString)
-                    pdata.Add("email", Email_Box.Text.ToString)
-                    pdata.Add("phone", Phone_Box.Text.ToString)
-                    pdata.Add("mob", Mobile_Box.Text.ToString)
+                    pdata.Add("company", capfirst(Company_Box.Text))
+                    pdata.Add("fname", capfirst(FirstName_Box.Text))
+                    pdata.Add("sname", capfirst(LastName_Box.Text))
+                    pdata.Add("address", Address_Box.Text)
+                    pdata.Add("city", City_Box.Text)
+                    pdata.Add("gstate", State_Box.Text)
+                    pdata.Add("pcode", PostCode_Box.Text)
+                    pdata.Add("country", Country_Box.Text)
+                    pdata.Add("email", Email_Box.Text)
+                    pdata.Add("phone", Phone_Box.Text)
+                    pdata.Add("mob", Mobile_Box.Text)
                     pdata.Add("fax", "")
                     pdata.Add("key", cdcode)
                     pdata.Add("serialnumber", "Loader")
@@ -342,7 +342,7 @@ Public Class RegoForm
                     ' Decode the responses
 
                     Dim reply = (New UTF8Encoding()).GetString(dres)
-                    If reply.ToString().StartsWith("Done") Then
+                    If reply.StartsWith("Done") Then
                         fsubmitted = True
                         Me.DialogResult = Windows.Forms.DialogResult.Yes
                     Else
